@@ -30,6 +30,8 @@ Partial Class GLRef
         Me.cmdSav = New System.Windows.Forms.ToolStripButton
         Me.cmdRev = New System.Windows.Forms.ToolStripButton
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator
+        Me.cmdPrev = New System.Windows.Forms.ToolStripButton
+        Me.cmdNext = New System.Windows.Forms.ToolStripButton
         Me.cmdExt = New System.Windows.Forms.ToolStripButton
         Me.Panel2 = New System.Windows.Forms.Panel
         Me.GridFind = New System.Windows.Forms.DataGridView
@@ -75,7 +77,7 @@ Partial Class GLRef
         'ToolStrip
         '
         Me.ToolStrip.BackColor = System.Drawing.SystemColors.Control
-        Me.ToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.cmdNew, Me.cmdEdt, Me.ToolStripSeparator1, Me.cmdSav, Me.cmdRev, Me.ToolStripSeparator2, Me.cmddel, Me.ToolStripSeparator3, Me.cmdExt})
+        Me.ToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.cmdNew, Me.cmdEdt, Me.ToolStripSeparator1, Me.cmdSav, Me.cmdRev, Me.ToolStripSeparator2, Me.cmdPrev, Me.cmdNext, Me.cmddel, Me.ToolStripSeparator3, Me.cmdExt})
         Me.ToolStrip.Location = New System.Drawing.Point(0, 0)
         Me.ToolStrip.Name = "ToolStrip"
         Me.ToolStrip.Size = New System.Drawing.Size(824, 38)
@@ -135,6 +137,26 @@ Partial Class GLRef
         '
         Me.ToolStripSeparator2.Name = "ToolStripSeparator2"
         Me.ToolStripSeparator2.Size = New System.Drawing.Size(6, 38)
+        '
+        'cmdPrev
+        '
+        Me.cmdPrev.AutoSize = False
+        Me.cmdPrev.Image = CType(resources.GetObject("cmdPrev.Image"), System.Drawing.Image)
+        Me.cmdPrev.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.cmdPrev.Name = "cmdPrev"
+        Me.cmdPrev.Size = New System.Drawing.Size(40, 33)
+        Me.cmdPrev.Text = "&Prev"
+        Me.cmdPrev.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        '
+        'cmdNext
+        '
+        Me.cmdNext.AutoSize = False
+        Me.cmdNext.Image = CType(resources.GetObject("cmdNext.Image"), System.Drawing.Image)
+        Me.cmdNext.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.cmdNext.Name = "cmdNext"
+        Me.cmdNext.Size = New System.Drawing.Size(40, 33)
+        Me.cmdNext.Text = "Ne&xt"
+        Me.cmdNext.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         '
         'cmdExt
         '
@@ -561,6 +583,8 @@ Partial Class GLRef
     Friend WithEvents cmdSav As System.Windows.Forms.ToolStripButton
     Friend WithEvents cmdRev As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmdPrev As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmdNext As System.Windows.Forms.ToolStripButton
     Friend WithEvents cmdExt As System.Windows.Forms.ToolStripButton
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
     Friend WithEvents Cntr As System.Windows.Forms.Panel

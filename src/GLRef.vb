@@ -347,7 +347,7 @@ Public Class GLRef
         End If
     End Sub
 
-    Private Sub cmdPrev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdPrev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrev.Click
         mQuery = "select max(refcode) as refcode From glref Where (iscancel is null or iscancel<=0) and refcode<" & Val(refcode.Text) & " "
 
         Dim MyRs As DataTable
@@ -366,7 +366,7 @@ Public Class GLRef
         End If
     End Sub
 
-    Private Sub cmdNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNext.Click
         mQuery = "select min(refcode) as refcode From glref Where (iscancel is null or iscancel<=0) and refcode>" & Val(refcode.Text) & " "
 
         Dim MyRs As DataTable
@@ -422,7 +422,7 @@ Public Class GLRef
             If UserResponse = MsgBoxResult.Yes Then
                 misErrors = Nothing
                 mErrMessage = ""
-                mQuery = "update GLRef set iscancel=1,cancuser='" & sUserId & "',cancdttm='" & Format(Now, "yyyyMMdd hhmm") & "' where refcode=" & Val(refcode.Text) & " "
+                mQuery = "update glref set iscancel=1,cancuser='" & sUserId & "',cancdttm='" & Format(Now, "yyyyMMdd hhmm") & "' where refcode=" & Val(refcode.Text) & " "
                 mErrMessage = exec_sql(dsnCompType, dsnCompStr, mQuery)
                 If Len(Trim(mErrMessage)) > 0 Then
                     misErrors += 1
