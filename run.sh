@@ -1,11 +1,11 @@
 #!/usr/bin/env bash
-# Sets up GLREF on Debian (Mono, Xvfb, MariaDB, and the databases glref and glref_test from src/glref.sql), then
-#   bash run.sh test                                    builds and runs the tests under Xvfb
+# Sets up GLREF on Debian (Mono, Xvfb, openbox, MariaDB, and the databases glref and glref_test from src/glref.sql), then
+#   bash run.sh test                                    builds and runs the tests under Xvfb and openbox
 #   bash run.sh start USER ACCESS BRANCH COMPANY MENU   opens GLRef on the database glref through example/
 set -e
 cd "$(dirname "$0")"
 [ "$(id -u)" = 0 ] || SUDO=sudo
-pkgs="mono-devel libmono-system-windows-forms4.0-cil xvfb xauth mariadb-server"
+pkgs="mono-devel libmono-system-windows-forms4.0-cil xvfb xauth openbox mariadb-server"
 if ! dpkg -s $pkgs >/dev/null 2>&1; then
   $SUDO apt-get update -qq
   DEBIAN_FRONTEND=noninteractive $SUDO apt-get install -y -qq $pkgs >/dev/null
@@ -17,7 +17,7 @@ for db in glref glref_test; do
 done
 export MONO_IOMAP=all
 case "$1" in
-  test) xvfb-run -a dotnet test tests/GLREF.Tests.vbproj ;;
+  test) xvfb-run -a sh -c 'openbox >/dev/null 2>&1 & sleep 1; dotnet test tests/GLREF.Tests.vbproj' ;;
   start) shift
     dotnet build example/GLRefStart.vbproj -v q -nologo
     mono example/bin/Debug/net48/GLRefStart.exe "server=localhost;user id=glref;password=glref;database=glref;sslmode=none" "$@" ;;
