@@ -11,13 +11,13 @@ Public Module GLGlobal
     Public dsnCompType As String
     Public dsnCompStr As String
 
-    Public Function getdata(ByVal sCompType As String, ByVal sCompStr As String, ByVal sQuery As String) As DataTable
-        Return MySqlHelper.ExecuteDataset(sCompStr, sQuery).Tables(0)
+    Public Function getdata(ByVal sCompType As String, ByVal sCompStr As String, ByVal sQuery As String, ByVal ParamArray sParams() As MySqlParameter) As DataTable
+        Return MySqlHelper.ExecuteDataset(sCompStr, sQuery, sParams).Tables(0)
     End Function
 
-    Public Function exec_sql(ByVal sCompType As String, ByVal sCompStr As String, ByVal sQuery As String) As String
+    Public Function exec_sql(ByVal sCompType As String, ByVal sCompStr As String, ByVal sQuery As String, ByVal ParamArray sParams() As MySqlParameter) As String
         Try
-            MySqlHelper.ExecuteNonQuery(sCompStr, sQuery)
+            MySqlHelper.ExecuteNonQuery(sCompStr, sQuery, sParams)
             Return ""
         Catch ex As Exception
             Return ex.Message

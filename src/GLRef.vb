@@ -156,7 +156,7 @@ Public Class GLRef
 
         If AddMode = Nothing Then
             cmdNew.Enabled = AlowAdd
-            cmddel.Enabled = AlowDel
+            cmddel.Enabled = AlowDel And CurRec > 0
             cmdEdt.Enabled = AlowEdt And CurRec > 0 And isCancel.Visible = False And islocked.Visible = False
             cmdSav.Enabled = False
             cmdRev.Enabled = False
@@ -183,6 +183,7 @@ Public Class GLRef
 
     Private Sub cmdsav_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSav.Click
         misErrors = Nothing
+        mErrMessage = ""
         If misErrors <= 0 And Len(Trim(refdesc.Text)) <= 0 Then
             Dim uigatevar As VariantType = MsgBox("Descripton not properly entered!", vbOKOnly, "WARNING")
             misErrors += 1
@@ -223,7 +224,7 @@ Public Class GLRef
             mQuery = "Insert Into glref(brancode,refcode,"
             mQuery = mQuery & "iscancel,cancuser,cancdttm,entruser,entrdttm) "
             mQuery = mQuery & "Values(" & Val(brancode.Text) & "," & Val(refcode.Text) & ","
-            mQuery = mQuery & "0,'','','" & sUserId & "','" & Format(Now, "yyyy/MM/dd hh:mm") & "'"
+            mQuery = mQuery & "0,'','','" & sUserId & "','" & Format(Now, "yyyy/MM/dd HH:mm") & "'"
             mQuery = mQuery & ")"
 
             mErrMessage = exec_sql(dsnCompType, dsnCompStr, mQuery)
@@ -237,7 +238,7 @@ Public Class GLRef
 
         If Len(Trim(mErrMessage)) <= 0 Then
             mQuery = "Update glref Set "
-            mQuery = mQuery & "refdesc='" & Trim(Replace(refdesc.Text, "'", "")) & "',"
+            mQuery = mQuery & "refdesc=@refdesc,"
             mQuery = mQuery & "brancode=" & Val(brancode.Text) & ","
             mQuery = mQuery & "inactive=" & IIf(Inactive.Checked, "1", "0") & ","
             If Inactive.Checked = True Then
@@ -246,10 +247,10 @@ Public Class GLRef
                 mQuery = mQuery & "inactuser='',inactdttm='',"
             End If
             mQuery = mQuery & "iscancel=0,cancuser='',cancdttm='',"
-            mQuery = mQuery & "updtuser='" & sUserId & "',updtdttm='" & Format(Now, "yyyy/MM/dd hh:mm") & "' "
+            mQuery = mQuery & "updtuser='" & sUserId & "',updtdttm='" & Format(Now, "yyyy/MM/dd HH:mm") & "' "
             mQuery = mQuery & "Where refcode=" & Val(refcode.Text) & " "
 
-            mErrMessage = exec_sql(dsnCompType, dsnCompStr, mQuery)
+            mErrMessage = exec_sql(dsnCompType, dsnCompStr, mQuery, New MySqlParameter("@refdesc", Trim(Replace(refdesc.Text, "'", ""))))
             If Len(Trim(mErrMessage)) > 0 Then
                 MsgBox(mErrMessage)
                 Exit Sub
@@ -277,19 +278,19 @@ Public Class GLRef
     End Sub
 
     Private Sub FindNow()
-        refcode.Text = ""
+        If CurRec = Nothing Then refcode.Text = ""
 
         mFindQuery = "select refcode as RefCode,refdesc as Ref_Description from glref "
         mFindQuery = mFindQuery & "where (iscancel is null or iscancel<=0) "
         mFindCond = Trim(FindStr.Text)
 
         If Len(Trim(mFindCond)) <> 0 Then
-            mFindQuery = mFindQuery & "and refdesc like '%" & Trim(Replace(mFindCond, "'", "''")) & "%' "
+            mFindQuery = mFindQuery & "and refdesc like @findcond "
         End If
 
         mFindQuery = mFindQuery & "order by refcode "
         dtFindHelpData = New DataTable("FindHelpData")
-        dtFindHelpData = getdata(dsnCompType, dsnCompStr, mFindQuery)
+        dtFindHelpData = getdata(dsnCompType, dsnCompStr, mFindQuery, New MySqlParameter("@findcond", "%" & mFindCond & "%"))
 
         GridFind.DataSource = dtFindHelpData.DefaultView
         SetupGridFindView()
@@ -422,7 +423,7 @@ Public Class GLRef
             If UserResponse = MsgBoxResult.Yes Then
                 misErrors = Nothing
                 mErrMessage = ""
-                mQuery = "update glref set iscancel=1,cancuser='" & sUserId & "',cancdttm='" & Format(Now, "yyyyMMdd hhmm") & "' where refcode=" & Val(refcode.Text) & " "
+                mQuery = "update glref set iscancel=1,cancuser='" & sUserId & "',cancdttm='" & Format(Now, "yyyy/MM/dd HH:mm") & "' where refcode=" & Val(refcode.Text) & " "
                 mErrMessage = exec_sql(dsnCompType, dsnCompStr, mQuery)
                 If Len(Trim(mErrMessage)) > 0 Then
                     misErrors += 1
@@ -431,6 +432,10 @@ Public Class GLRef
                 Else
                     MsgBox("Code deleted Seccessfully!")
                     refcode.Text = 0
+                    CurRec = Nothing
+                    FindNow()
+                    RefrForm()
+                    ActiForm()
                 End If
             End If
 

@@ -72,8 +72,8 @@ Public Class GLRefTests
         Assert.Equal("Reference Items @ Test Co (tester) Rel. 1.0.0.0", f.Text)
         Assert.Equal("1", f.brancode.Text)
         Assert.Equal("1,4", GridCodes())
-        Assert.True(f.cmdNew.Enabled And f.cmddel.Enabled)
-        Assert.False(f.cmdEdt.Enabled Or f.cmdSav.Enabled)
+        Assert.True(f.cmdNew.Enabled)
+        Assert.False(f.cmdEdt.Enabled Or f.cmdSav.Enabled Or f.cmddel.Enabled)
     End Sub
 
     <Fact>
@@ -104,7 +104,11 @@ Public Class GLRefTests
         Assert.True(f.Inactive.Checked)
         Assert.Equal("clerk", f.entruser.Text)
         Assert.False(f.isCancel.Visible)
-        Assert.True(f.cmdEdt.Enabled)
+        Assert.True(f.cmdEdt.Enabled And f.cmddel.Enabled)
+        exec_sql(dsnCompType, Conn, "update glref set iscancel=1 where refcode=1")
+        View(1)
+        Assert.True(f.isCancel.Visible)
+        Assert.False(f.cmdEdt.Enabled)
     End Sub
 
     <Fact>
@@ -138,10 +142,13 @@ Public Class GLRefTests
         Open()
         View(1)
         f.cmdEdt.PerformClick()
-        f.refdesc.Text = "Office rent"
-        f.cmdSav.PerformClick()
+        f.FindStr.Text = "rent"
+        f.refdesc.Text = "Office rent\"
+        Assert.Empty(Answer(f.cmdSav))
+        Assert.Equal("1", f.refcode.Text)
+        Assert.Equal("Office rent\", f.refdesc.Text)
         Dim r = Row(1)
-        Assert.Equal("Office rent", r("refdesc"))
+        Assert.Equal("Office rent\", r("refdesc"))
         Assert.Equal("clerk", r("entruser"))
         Assert.Equal("tester", r("updtuser"))
         Assert.NotEqual("", r("updtdttm"))
@@ -190,11 +197,9 @@ Public Class GLRefTests
         Assert.Equal(1, r("iscancel"))
         Assert.Equal("tester", r("cancuser"))
         Assert.NotEqual("", r("cancdttm"))
-        View(4)
-        Assert.True(f.isCancel.Visible)
-        Assert.False(f.cmdEdt.Enabled)
-        f.Find_Now.PerformClick()
         Assert.Equal("1", GridCodes())
+        Assert.Equal("", f.refdesc.Text)
+        Assert.False(f.cmdEdt.Enabled)
     End Sub
 
     <Fact>
