@@ -432,10 +432,7 @@ Public Class GLRef
                 Else
                     MsgBox("Code deleted Seccessfully!")
                     refcode.Text = 0
-                    CurRec = Nothing
-                    FindNow()
-                    RefrForm()
-                    ActiForm()
+                    cmdrev_Click(sender, e)
                 End If
             End If
 
