@@ -47,13 +47,13 @@ Public Class GLRef
         End Select
     End Function
 
-    Private Sub GLChrtcate_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub GLRef_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         Dim rect As Rectangle = Screen.FromControl(Me).WorkingArea
         Me.Top = rect.Top + CInt((rect.Height / 2) - (Me.Height / 2))
         Me.Left = rect.Left + CInt((rect.Width / 2) - (Me.Width / 2))
     End Sub
 
-    Private Sub GLChrtcate_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub GLRef_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim mhFileInfo As Object
         Dim mhVersion As String = ""
         Dim sFileName As String
