@@ -25,7 +25,7 @@ Public Class GLRef
         Dim keyPressed As System.Windows.Forms.Keys = CType(msg.WParam.ToInt32(), System.Windows.Forms.Keys)
         Select Case keyPressed
             Case System.Windows.Forms.Keys.Enter
-                Dim ctlName = Me.ActiveControl.GetType().Name.Trim().ToString().ToUpper()
+                Dim ctlName = Me.ActiveControl.GetType().Name.Trim().ToUpper()
                 If ctlName = "TextBox".ToUpper() Then
                     System.Windows.Forms.SendKeys.Send("{tab}")
                     Return True
@@ -185,7 +185,7 @@ Public Class GLRef
         misErrors = Nothing
         mErrMessage = ""
         If misErrors <= 0 And Len(Trim(refdesc.Text)) <= 0 Then
-            Dim uigatevar As VariantType = MsgBox("Descripton not properly entered!", vbOKOnly, "WARNING")
+            MsgBox("Descripton not properly entered!", vbOKOnly, "WARNING")
             misErrors += 1
         End If
 
@@ -209,7 +209,7 @@ Public Class GLRef
         End If
 
         If misErrors <= 0 And Val(refcode.Text) <= 0 Then
-            Dim uigatevar As VariantType = MsgBox("Code not properly generated!", vbOKOnly, "WARNING")
+            MsgBox("Code not properly generated!", vbOKOnly, "WARNING")
             misErrors += 1
         End If
 
@@ -289,7 +289,6 @@ Public Class GLRef
         End If
 
         mFindQuery = mFindQuery & "order by refcode "
-        dtFindHelpData = New DataTable("FindHelpData")
         dtFindHelpData = getdata(dsnCompType, dsnCompStr, mFindQuery, New MySqlParameter("@findcond", "%" & mFindCond & "%"))
 
         GridFind.DataSource = dtFindHelpData.DefaultView
@@ -415,10 +414,7 @@ Public Class GLRef
     End Sub
 
     Private Sub cmddel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmddel.Click
-        Dim intRes As Integer
         If AddMode = Nothing AndAlso AlowDel Then
-            intRes = 0
-            intRes = 0
             Dim UserResponse As Object = MsgBox("Are You Sure, Delete this Item ?", MsgBoxStyle.YesNo, "Question")
             If UserResponse = MsgBoxResult.Yes Then
                 misErrors = Nothing
