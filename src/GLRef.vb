@@ -427,7 +427,6 @@ Public Class GLRef
                     Exit Sub
                 Else
                     MsgBox("Code deleted Seccessfully!")
-                    refcode.Text = 0
                     cmdrev_Click(sender, e)
                 End If
             End If
